@@ -1,0 +1,407 @@
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class Form1
+
+    Private vv As Integer
+    Private NumberOfFiles As Integer
+    Private TToday As String
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        FolderBrowserDialog1.ShowDialog()
+        TextBox11.Text = FolderBrowserDialog1.SelectedPath.ToString
+
+    End Sub
+    Public Sub ShowSubDirectory(ByVal TargetDirectory As String)
+        Dim Subs() As String
+        Dim m As Integer
+        Dim directoryList As String()
+        Dim fileEntries As String() = Directory.GetFiles(TargetDirectory)
+        Dim directory1 As String
+        Dim entryName As String
+        Dim Parts() As String
+        Dim BtnPressed As Boolean = True
+        directory1 = TextBox12.Text
+        Subs = Split(directory1, ";")
+        For Each entryName In fileEntries
+
+
+            If InStr(entryName, ".", CompareMethod.Text) > 1 Then
+                Parts = Split(entryName, ".")
+                For m = 0 To UBound(Subs)
+                    If Not Trim(Subs(m)) = "" Then
+                        If "." & Parts(UBound(Parts)).ToLower = Trim(Subs(m)) Then
+                            FindAndReplace(entryName)
+
+                        End If
+                    End If
+                Next
+            End If
+
+        Next
+
+        If BtnPressed = True Then
+
+            directoryList = Directory.GetDirectories(TargetDirectory)
+
+
+            For Each entryName In directoryList
+
+                ShowSubDirectory(entryName)
+            Next
+
+        End If
+
+    End Sub
+
+
+    Public Sub FindAndReplace(ByVal FName As String)
+
+        Dim oldTxt As String
+        Dim oldMember As String
+        Dim oldProperty As String
+        Dim oldEvent As String
+        Dim oldField As String
+
+        Dim newTxt As String
+        Dim newMember As String
+        Dim newProperty As String
+        Dim newEvent As String
+        Dim newField As String
+
+        Dim Rx As System.Text.RegularExpressions.Regex
+
+        Dim options As New System.Text.RegularExpressions.RegexOptions
+        oldTxt = TextBox1.Text
+        newTxt = TextBox2.Text
+
+        oldMember = TextBox3.Text
+        newMember = TextBox4.Text
+
+        oldProperty = TextBox5.Text
+        newProperty = TextBox6.Text
+
+        oldEvent = TextBox7.Text
+        newEvent = TextBox8.Text
+
+        oldField = TextBox9.Text
+        newField = TextBox10.Text
+
+
+
+
+        options = System.Text.RegularExpressions.RegexOptions.IgnoreCase
+
+        Rx = New System.Text.RegularExpressions.Regex(oldTxt, options)
+        Dim FileToOpen As String
+        If FName <> "" Then
+
+            Dim File_exists As Boolean
+            File_exists = IO.File.Exists(FName)
+            If File_exists = True Then
+                Dim itbenot As Integer
+                Dim sValue As String
+
+                Dim reader As IO.StreamReader
+                Dim writer As IO.StreamWriter
+                itbenot = 0
+                reader = IO.File.OpenText(FName)
+                sValue = reader.ReadToEnd
+                FileToOpen = sValue
+
+                reader.Close()
+                reader.Dispose()
+
+                If System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt, options) = True Then
+                    itbenot = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt, newTxt, options)
+                End If
+                If oldMember <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldMember, options) = True Then
+                    itbenot = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldMember, newMember, options)
+
+                End If
+                If oldProperty <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldProperty, options) = True Then
+                    itbenot = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldProperty, newProperty, options)
+                End If
+                If oldEvent <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldEvent, options) = True Then
+                    itbenot = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldEvent, newEvent, options)
+                End If
+
+                If oldField <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldField, options) = True Then
+                    itbenot = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldField, newField, options)
+                End If
+                If itbenot = 1 Then
+                    File.SetAttributes(FName, IO.FileAttributes.Archive)
+                    writer = New IO.StreamWriter(FName)
+                    writer.Write(sValue)
+                    writer.Close()
+
+                    NumberOfFiles += 1
+                    Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified And So Far..."
+                End If
+
+            Else
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        If Trim(TextBox11.Text) = "" Then
+            MsgBox("Select Source Folder", MsgBoxStyle.Critical)
+            Button2.Focus()
+            Return
+        End If
+        If Trim(TextBox12.Text) = "" Then
+            MsgBox("Enter File's Extention", MsgBoxStyle.Critical)
+            Return
+        End If
+        If TextBox1.Text = "" Then
+            MsgBox("Atleast One Find What Neccessary For Operation", MsgBoxStyle.Critical)
+            TextBox1.Focus()
+            Return
+        End If
+
+        Button1.Enabled = False
+        ProgressBar1.Value = 1
+        ProgressBar1.Visible = True
+
+        ShowSubDirectory(TextBox11.Text)
+        Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified."
+        ProgressBar1.Visible = False
+        Button1.Enabled = True
+        MsgBox("Done!", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        readfile()
+        KillApp()
+        MenuUpdate()
+        LoadFormFromRegistry()
+        ProgressBar1.Visible = False
+        Label13.Text = ""
+        NumberOfFiles = 0
+    End Sub
+
+    Private Sub readfile()
+        Dim StrText As String
+
+        Try
+
+
+            StrText = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+            If System.IO.File.Exists(StrText + "\zindex.dat") Then
+                MsgBox("The Application has been killed by ObreTix, Please uninstall.")
+                Me.Close()
+            End If
+
+
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub pb1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb1.Click
+        System.Diagnostics.Process.Start("https://www.paypal.com/cgi-bin/webscr?cmd=_s-xclick&hosted_button_id=YOUR_BUTTON_ID")
+    End Sub
+
+    Public Sub MenuUpdate()
+        Try
+
+
+        Dim StrText As String
+        Dim version As String
+
+        Dim dst As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://www.obretix.example/update/updatefandr.txt")
+        Dim dr As System.Net.HttpWebResponse
+        dr = dst.GetResponse
+        Dim sr As IO.StreamReader
+        sr = New IO.StreamReader(dr.GetResponseStream)
+
+        StrText = sr.ReadToEnd
+        version = Application.ProductVersion
+
+    If StrText.Contains(version) Then
+    Else
+
+                UpdateAvailableToolStripMenuItem.Visible = True
+    End If
+
+        Catch ex As Exception
+
+        End Try
+        End Sub
+
+    Public Sub KillApp()
+        Try
+
+
+        Dim strText As String
+        Dim StrFromfile As String
+        Dim dst As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://www.obretix.example/update/endfandr.txt")
+        Dim dr As System.Net.HttpWebResponse
+        dr = dst.GetResponse
+        Dim sr As IO.StreamReader
+        sr = New IO.StreamReader(dr.GetResponseStream)
+        StrFromfile = sr.ReadToEnd
+        strText = "endit"
+
+    If StrFromfile.Contains(strText) Then
+            Dim strFullPath As String
+            strFullPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+            MsgBox("The Application has been killed by ObreTix, Please uninstall.")
+            My.Computer.FileSystem.WriteAllText(strFullPath + "\zindex.dat", "endit", False)
+            Me.Close()
+
+        Else
+
+    End If
+
+        Catch ex As Exception
+
+        End Try
+        End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        CheckForUpdates()
+    End Sub
+
+    Public Sub CheckForUpdates()
+        Try
+        Dim StrText As String
+        Dim version As String
+
+        Dim dst As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://www.obretix.example/update/updatefandr.txt")
+        Dim dr As System.Net.HttpWebResponse
+        dr = dst.GetResponse
+        Dim sr As IO.StreamReader
+        sr = New IO.StreamReader(dr.GetResponseStream)
+
+        StrText = sr.ReadToEnd
+        version = Application.ProductVersion
+
+    If StrText.Contains(version) Then
+        MsgBox("You are using the most current version of the software.")
+    Else
+
+            MsgBox("There is a new update click ok to download now.")
+            System.Diagnostics.Process.Start("http://www.obretix.example/update/updatefandr.zip")
+
+        End If
+
+        Catch ex As Exception
+
+
+            MsgBox(" You are not connected to the internet. Please connect before updating!")
+
+        End Try
+    End Sub
+
+    Private Sub CheckForUpdatesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem1.Click
+        CheckForUpdates()
+
+    End Sub
+
+    Private Sub UpdateAvailableToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateAvailableToolStripMenuItem.Click
+        System.Diagnostics.Process.Start("http://www.obretix.example/update/updatefandr.zip")
+    End Sub
+
+    Dim AppRegyPath As String = "Software\ObreTix\Zipit"
+
+    Dim _appCuKey As RegistryKey
+    Public ReadOnly Property AppCuKey() As RegistryKey
+        Get
+            If _appCuKey Is Nothing Then
+                _appCuKey = Registry.CurrentUser.OpenSubKey(AppRegyPath, True)
+                If _appCuKey Is Nothing Then
+                    _appCuKey = Registry.CurrentUser.CreateSubKey(AppRegyPath)
+                End If
+            End If
+            Return _appCuKey
+        End Get
+    End Property
+
+    Dim rvn_ZipFile As String = "zipfile"
+    Dim rvn_DirToZip As String = "dirToZip"
+    Dim rvn_txtfind As String = "Text2Find"
+    Dim rvn_txtreplace As String = "Text2Replace"
+    Dim rvn_txtextention As String = "TextExtention"
+
+    Private Sub SaveFormToRegistry()
+
+        ' Save registry
+        If AppCuKey IsNot Nothing Then
+            If Not String.IsNullOrEmpty(TextBox1.Text) Then
+                AppCuKey.SetValue(rvn_txtfind, TextBox1.Text)
+            End If
+            If Not String.IsNullOrEmpty(TextBox2.Text) Then
+                AppCuKey.SetValue(rvn_txtreplace, TextBox2.Text)
+            End If
+            If Not String.IsNullOrEmpty(TextBox11.Text) Then
+                AppCuKey.SetValue(rvn_DirToZip, TextBox11.Text)
+            End If
+            If Not String.IsNullOrEmpty(TextBox12.Text) Then
+                AppCuKey.SetValue(rvn_txtextention, TextBox12.Text)
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub LoadFormFromRegistry()
+        If AppCuKey IsNot Nothing Then
+            Dim tempString As String
+
+            tempString = AppCuKey.GetValue(rvn_ZipFile)
+            If Not String.IsNullOrEmpty(tempString) Then
+            End If
+
+            tempString = AppCuKey.GetValue(rvn_DirToZip)
+            If Not String.IsNullOrEmpty(tempString) Then
+                TextBox11.Text = tempString
+            End If
+
+            tempString = AppCuKey.GetValue(rvn_txtfind)
+            If Not String.IsNullOrEmpty(tempString) Then
+                TextBox1.Text = tempString
+            End If
+            tempString = AppCuKey.GetValue(rvn_txtreplace)
+            If Not String.IsNullOrEmpty(tempString) Then
+                TextBox2.Text = tempString
+            End If
+            tempString = AppCuKey.GetValue(rvn_txtextention)
+            If Not String.IsNullOrEmpty(tempString) Then
+                TextBox12.Text = tempString
+            End If
+        End If
+
+    End Sub
+
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        SaveFormToRegistry()
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub CloseToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        Form2.Show()
+
+    End Sub
+End Class

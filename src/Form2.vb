@@ -1,0 +1,17 @@
+Public Class Form2
+
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' The help page resolves against the process working directory, not the executable's
+        ' folder.
+        Dim curdir As String = Environment.CurrentDirectory
+        WebBrowser1.Navigate(curdir + "\fastreplace\index.html")
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnvisit.Click
+
+        ' Starting a URL hands it to the shell's default browser.
+        System.Diagnostics.Process.Start("http://www.studio.example")
+
+    End Sub
+End Class
