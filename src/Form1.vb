@@ -17,7 +17,12 @@ Public Class Form1
         Dim Subs() As String
         Dim m As Integer
         Dim directoryList As String()
-        Dim fileEntries As String() = Directory.GetFiles(TargetDirectory)
+        Dim fileEntries As String()
+        Try
+            fileEntries = Directory.GetFiles(TargetDirectory)
+        Catch ex As UnauthorizedAccessException
+            Return
+        End Try
         Dim directory1 As String
         Dim entryName As String
         Dim Parts() As String
@@ -31,7 +36,7 @@ Public Class Form1
                 Parts = Split(entryName, ".")
                 For m = 0 To UBound(Subs)
                     If Not Trim(Subs(m)) = "" Then
-                        If "." & Parts(UBound(Parts)).ToLower = Trim(Subs(m)) Then
+                        If "." & Parts(UBound(Parts)).ToLower = Trim(Subs(m)).ToLower Then
                             FindAndReplace(entryName)
 
                         End If
@@ -105,9 +110,17 @@ Public Class Form1
 
                 Dim reader As IO.StreamReader
                 Dim writer As IO.StreamWriter
+                Dim encoding As System.Text.Encoding
                 itbenot = 0
-                reader = IO.File.OpenText(FName)
-                sValue = reader.ReadToEnd
+                reader = New IO.StreamReader(FName, New System.Text.UTF8Encoding(False, True))
+                Try
+                    sValue = reader.ReadToEnd
+                Catch ex As System.Text.DecoderFallbackException
+                    reader.Close()
+                    reader = New IO.StreamReader(FName, System.Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.ANSICodePage))
+                    sValue = reader.ReadToEnd
+                End Try
+                encoding = reader.CurrentEncoding
                 FileToOpen = sValue
 
                 reader.Close()
@@ -137,7 +150,7 @@ Public Class Form1
                 End If
                 If itbenot = 1 Then
                     File.SetAttributes(FName, IO.FileAttributes.Archive)
-                    writer = New IO.StreamWriter(FName)
+                    writer = New IO.StreamWriter(FName, False, encoding)
                     writer.Write(sValue)
                     writer.Close()
 
@@ -155,7 +168,7 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        If Trim(TextBox11.Text) = "" Then
+        If Trim(TextBox11.Text) = "" OrElse Not Directory.Exists(TextBox11.Text) Then
             MsgBox("Select Source Folder", MsgBoxStyle.Critical)
             Button2.Focus()
             Return
@@ -169,10 +182,18 @@ Public Class Form1
             TextBox1.Focus()
             Return
         End If
+        Try
+            Dim pattern As New System.Text.RegularExpressions.Regex(TextBox1.Text)
+        Catch ex As ArgumentException
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            TextBox1.Focus()
+            Return
+        End Try
 
         Button1.Enabled = False
         ProgressBar1.Value = 1
         ProgressBar1.Visible = True
+        NumberOfFiles = 0
 
         ShowSubDirectory(TextBox11.Text)
         Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified."

@@ -19,6 +19,8 @@ Public Class ReplaceTests
         File.WriteAllText(Path.Combine(root, "a", "b", "deep.CSS"), "hellllo colour")
         File.WriteAllText(Path.Combine(root, "a", "other.txt"), "hello colour")
         File.WriteAllText(Path.Combine(root, "a", "plain.html"), "nothing here")
+        Dim ansi As Text.Encoding = Text.Encoding.GetEncoding(1252)
+        File.WriteAllBytes(Path.Combine(root, "a", "ansi.html"), ansi.GetBytes("Café hello"))
         Using desk As New Desk
             Dim form As FastReplace.Form1 = desk.Open()
             form.TextBox11.Text = root
@@ -32,16 +34,19 @@ Public Class ReplaceTests
             Assert.Equal("Bye paint", File.ReadAllText(Path.Combine(root, "a", "b", "deep.CSS")))
             Assert.Equal("hello colour", File.ReadAllText(Path.Combine(root, "a", "other.txt")))
             Assert.Equal("nothing here", File.ReadAllText(Path.Combine(root, "a", "plain.html")))
-            Assert.Equal("2 File(s) Has Been Modified.", form.Label13.Text)
+            Assert.Equal(ansi.GetBytes("Café Bye"), File.ReadAllBytes(Path.Combine(root, "a", "ansi.html")))
+            Assert.Equal("3 File(s) Has Been Modified.", form.Label13.Text)
             Assert.Equal({"Done!"}, desk.Messages)
         End Using
     End Sub
 
     <Theory>
-    <InlineData("TextBox11", "Select Source Folder")>
-    <InlineData("TextBox12", "Enter File's Extention")>
-    <InlineData("TextBox1", "Atleast One Find What Neccessary For Operation")>
-    Public Sub ReplaceAsksForAMissingInputAndTouchesNoFile(ByVal emptyBox As String, ByVal message As String)
+    <InlineData("TextBox11", "", "Select Source Folder")>
+    <InlineData("TextBox11", "no such folder", "Select Source Folder")>
+    <InlineData("TextBox12", "", "Enter File's Extention")>
+    <InlineData("TextBox1", "", "Atleast One Find What Neccessary For Operation")>
+    <InlineData("TextBox1", "(hello", "parsing ""(hello"" - Not enough )'s.")>
+    Public Sub ReplaceAsksForAMissingOrWrongInputAndTouchesNoFile(ByVal box As String, ByVal value As String, ByVal message As String)
         Dim root As String = Desk.NewFolder()
         File.WriteAllText(Path.Combine(root, "page.html"), "hello")
         Using desk As New Desk
@@ -50,7 +55,7 @@ Public Class ReplaceTests
             form.TextBox12.Text = ".html"
             form.TextBox1.Text = "hello"
             form.TextBox2.Text = "bye"
-            form.Controls(emptyBox).Text = ""
+            form.Controls(box).Text = value
             form.Button1.PerformClick()
             Assert.Equal({message}, desk.Messages)
             Assert.Equal("hello", File.ReadAllText(Path.Combine(root, "page.html")))
