@@ -250,6 +250,7 @@ Public Class Form1
         sr = New IO.StreamReader(dr.GetResponseStream)
 
         StrText = sr.ReadToEnd
+        sr.Close()
         version = Application.ProductVersion
 
     If StrText.Contains(version) Then
@@ -275,6 +276,7 @@ Public Class Form1
         Dim sr As IO.StreamReader
         sr = New IO.StreamReader(dr.GetResponseStream)
         StrFromfile = sr.ReadToEnd
+        sr.Close()
         strText = "endit"
 
     If StrFromfile.Contains(strText) Then
@@ -309,6 +311,7 @@ Public Class Form1
         sr = New IO.StreamReader(dr.GetResponseStream)
 
         StrText = sr.ReadToEnd
+        sr.Close()
         version = Application.ProductVersion
 
     If StrText.Contains(version) Then
