@@ -2,9 +2,8 @@ Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' The help page resolves against the process working directory, not the executable's
-        ' folder.
-        Dim curdir As String = Environment.CurrentDirectory
+        ' The help page lies in the program's folder.
+        Dim curdir As String = Application.StartupPath
         WebBrowser1.Navigate(curdir + "\fastreplace\index.html")
     End Sub
 

@@ -37,11 +37,11 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsTheHelpPageOfTheWorkingFolder()
+    Public Sub AboutShowsTheHelpPageOfTheProgramFolder()
         Using desk As New Desk
             desk.Open().AboutToolStripMenuItem.PerformClick()
             Assert.True(Application.OpenForms.OfType(Of FastReplace.Form2)().Single().Visible)
-            Assert.True(File.Exists(Path.Combine(Environment.CurrentDirectory, "fastreplace", "index.html")))
+            Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fastreplace", "index.html")))
         End Using
     End Sub
 End Class
