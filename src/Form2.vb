@@ -3,11 +3,10 @@ Public Class Form2
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The help page lies in the program's folder.
-        Dim curdir As String = Application.StartupPath
-        WebBrowser1.Navigate(curdir + "\fastreplace\index.html")
+        WebBrowser1.Navigate(Application.StartupPath + "\fastreplace\index.html")
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnvisit.Click
+    Private Sub btnvisit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnvisit.Click
 
         ' Starting a URL hands it to the shell's default browser.
         System.Diagnostics.Process.Start("http://www.studio.example")
