@@ -64,54 +64,48 @@ Public Class Form1
     Public Sub FindAndReplace(ByVal FName As String)
 
         Dim oldTxt As String
-        Dim oldMember As String
-        Dim oldProperty As String
-        Dim oldEvent As String
-        Dim oldField As String
+        Dim oldTxt2 As String
+        Dim oldTxt3 As String
+        Dim oldTxt4 As String
+        Dim oldTxt5 As String
 
         Dim newTxt As String
-        Dim newMember As String
-        Dim newProperty As String
-        Dim newEvent As String
-        Dim newField As String
+        Dim newTxt2 As String
+        Dim newTxt3 As String
+        Dim newTxt4 As String
+        Dim newTxt5 As String
 
-        Dim Rx As System.Text.RegularExpressions.Regex
-
-        Dim options As New System.Text.RegularExpressions.RegexOptions
+        Dim options As System.Text.RegularExpressions.RegexOptions
         oldTxt = TextBox1.Text
         newTxt = TextBox2.Text
 
-        oldMember = TextBox3.Text
-        newMember = TextBox4.Text
+        oldTxt2 = TextBox3.Text
+        newTxt2 = TextBox4.Text
 
-        oldProperty = TextBox5.Text
-        newProperty = TextBox6.Text
+        oldTxt3 = TextBox5.Text
+        newTxt3 = TextBox6.Text
 
-        oldEvent = TextBox7.Text
-        newEvent = TextBox8.Text
+        oldTxt4 = TextBox7.Text
+        newTxt4 = TextBox8.Text
 
-        oldField = TextBox9.Text
-        newField = TextBox10.Text
+        oldTxt5 = TextBox9.Text
+        newTxt5 = TextBox10.Text
 
 
 
 
         options = System.Text.RegularExpressions.RegexOptions.IgnoreCase
 
-        Rx = New System.Text.RegularExpressions.Regex(oldTxt, options)
-        Dim FileToOpen As String
         If FName <> "" Then
 
-            Dim File_exists As Boolean
-            File_exists = IO.File.Exists(FName)
-            If File_exists = True Then
-                Dim itbenot As Integer
+            If IO.File.Exists(FName) Then
+                Dim modified As Integer
                 Dim sValue As String
 
                 Dim reader As IO.StreamReader
                 Dim writer As IO.StreamWriter
                 Dim encoding As System.Text.Encoding
-                itbenot = 0
+                modified = 0
                 reader = New IO.StreamReader(FName, New System.Text.UTF8Encoding(False, True))
                 Try
                     sValue = reader.ReadToEnd
@@ -121,34 +115,33 @@ Public Class Form1
                     sValue = reader.ReadToEnd
                 End Try
                 encoding = reader.CurrentEncoding
-                FileToOpen = sValue
 
                 reader.Close()
                 reader.Dispose()
 
                 If System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt, options) = True Then
-                    itbenot = 1
+                    modified = 1
                     sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt, newTxt, options)
                 End If
-                If oldMember <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldMember, options) = True Then
-                    itbenot = 1
-                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldMember, newMember, options)
+                If oldTxt2 <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt2, options) = True Then
+                    modified = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt2, newTxt2, options)
 
                 End If
-                If oldProperty <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldProperty, options) = True Then
-                    itbenot = 1
-                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldProperty, newProperty, options)
+                If oldTxt3 <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt3, options) = True Then
+                    modified = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt3, newTxt3, options)
                 End If
-                If oldEvent <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldEvent, options) = True Then
-                    itbenot = 1
-                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldEvent, newEvent, options)
+                If oldTxt4 <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt4, options) = True Then
+                    modified = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt4, newTxt4, options)
                 End If
 
-                If oldField <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldField, options) = True Then
-                    itbenot = 1
-                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldField, newField, options)
+                If oldTxt5 <> "" AndAlso System.Text.RegularExpressions.Regex.IsMatch(sValue, oldTxt5, options) = True Then
+                    modified = 1
+                    sValue = System.Text.RegularExpressions.Regex.Replace(sValue, oldTxt5, newTxt5, options)
                 End If
-                If itbenot = 1 Then
+                If modified = 1 Then
                     File.SetAttributes(FName, IO.FileAttributes.Archive)
                     writer = New IO.StreamWriter(FName, False, encoding)
                     writer.Write(sValue)
