@@ -13,8 +13,8 @@ Public Class Form1
         TextBox11.Text = FolderBrowserDialog1.SelectedPath.ToString
 
     End Sub
-    Public Sub ShowSubDirectory(ByVal TargetDirectory As String)
-        Dim Subs() As String
+    Public Sub ReplaceInDirectory(ByVal TargetDirectory As String)
+        Dim extensions() As String
         Dim m As Integer
         Dim directoryList As String()
         Dim fileEntries As String()
@@ -23,20 +23,19 @@ Public Class Form1
         Catch ex As UnauthorizedAccessException
             Return
         End Try
-        Dim directory1 As String
+        Dim extensionList As String
         Dim entryName As String
         Dim Parts() As String
-        Dim BtnPressed As Boolean = True
-        directory1 = TextBox12.Text
-        Subs = Split(directory1, ";")
+        extensionList = TextBox12.Text
+        extensions = Split(extensionList, ";")
         For Each entryName In fileEntries
 
 
             If InStr(entryName, ".", CompareMethod.Text) > 1 Then
                 Parts = Split(entryName, ".")
-                For m = 0 To UBound(Subs)
-                    If Not Trim(Subs(m)) = "" Then
-                        If "." & Parts(UBound(Parts)).ToLower = Trim(Subs(m)).ToLower Then
+                For m = 0 To UBound(extensions)
+                    If Not Trim(extensions(m)) = "" Then
+                        If "." & Parts(UBound(Parts)).ToLower = Trim(extensions(m)).ToLower Then
                             FindAndReplace(entryName)
 
                         End If
@@ -46,17 +45,13 @@ Public Class Form1
 
         Next
 
-        If BtnPressed = True Then
-
-            directoryList = Directory.GetDirectories(TargetDirectory)
+        directoryList = Directory.GetDirectories(TargetDirectory)
 
 
-            For Each entryName In directoryList
+        For Each entryName In directoryList
 
-                ShowSubDirectory(entryName)
-            Next
-
-        End If
+            ReplaceInDirectory(entryName)
+        Next
 
     End Sub
 
@@ -188,7 +183,7 @@ Public Class Form1
         ProgressBar1.Visible = True
         NumberOfFiles = 0
 
-        ShowSubDirectory(TextBox11.Text)
+        ReplaceInDirectory(TextBox11.Text)
         Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified."
         ProgressBar1.Visible = False
         Button1.Enabled = True
