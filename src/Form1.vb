@@ -3,14 +3,12 @@ Imports Microsoft.Win32
 
 Public Class Form1
 
-    Private vv As Integer
     Private NumberOfFiles As Integer
-    Private TToday As String
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         FolderBrowserDialog1.ShowDialog()
-        TextBox11.Text = FolderBrowserDialog1.SelectedPath.ToString
+        TextBox11.Text = FolderBrowserDialog1.SelectedPath
 
     End Sub
     Public Sub ReplaceInDirectory(ByVal TargetDirectory As String)
@@ -143,7 +141,7 @@ Public Class Form1
                     writer.Close()
 
                     NumberOfFiles += 1
-                    Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified And So Far..."
+                    Label13.Text = NumberOfFiles & " File(s) Has Been Modified And So Far..."
                 End If
 
             Else
@@ -184,7 +182,7 @@ Public Class Form1
         NumberOfFiles = 0
 
         ReplaceInDirectory(TextBox11.Text)
-        Label13.Text = CStr(NumberOfFiles) & " File(s) Has Been Modified."
+        Label13.Text = NumberOfFiles & " File(s) Has Been Modified."
         ProgressBar1.Visible = False
         Button1.Enabled = True
         MsgBox("Done!", MsgBoxStyle.Information)
