@@ -342,7 +342,7 @@ Public Class Form1
     End Property
 
     Dim rvn_ZipFile As String = "zipfile"
-    Dim rvn_DirToZip As String = "dirToZip"
+    Dim rvn_SourceDir As String = "dirToZip"
     Dim rvn_txtfind As String = "Text2Find"
     Dim rvn_txtreplace As String = "Text2Replace"
     Dim rvn_txtextention As String = "TextExtention"
@@ -358,7 +358,7 @@ Public Class Form1
                 AppCuKey.SetValue(rvn_txtreplace, TextBox2.Text)
             End If
             If Not String.IsNullOrEmpty(TextBox11.Text) Then
-                AppCuKey.SetValue(rvn_DirToZip, TextBox11.Text)
+                AppCuKey.SetValue(rvn_SourceDir, TextBox11.Text)
             End If
             If Not String.IsNullOrEmpty(TextBox12.Text) Then
                 AppCuKey.SetValue(rvn_txtextention, TextBox12.Text)
@@ -376,7 +376,7 @@ Public Class Form1
             If Not String.IsNullOrEmpty(tempString) Then
             End If
 
-            tempString = AppCuKey.GetValue(rvn_DirToZip)
+            tempString = AppCuKey.GetValue(rvn_SourceDir)
             If Not String.IsNullOrEmpty(tempString) Then
                 TextBox11.Text = tempString
             End If
